@@ -195,7 +195,7 @@ Public Class Form1
 
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
         If firstTime = 1 Then 'avvio crono
-            tempoIniziale = Timer
+            tempoIniziale = DateAndTime.Timer
             firstTime = 0
         End If
 
@@ -248,7 +248,7 @@ Public Class Form1
         End If
 
         If TextBox1.Text = RichTextBox1.Text Then 'imposta tempo totale e ferma crono
-            tempoTotale = Timer - CType(tempoIniziale, Double)
+            tempoTotale = DateAndTime.Timer - CType(tempoIniziale, Double)
             ' finito must be set before TextBox1.Text is overwritten below, because that
             ' assignment raises this handler again and finito keeps the bar and colours from being
             ' redrawn.

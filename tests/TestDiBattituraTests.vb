@@ -1,7 +1,4 @@
 Imports System.IO
-Imports System.Text.RegularExpressions
-Imports System.Windows.Forms
-Imports TestDiBattitura
 Imports Xunit
 
 ' Every test works on the program's own default instances, so none may run beside another.

@@ -16,7 +16,7 @@ Public Class Form1
     Dim lunghezzaFrase As Integer
 
     Public Sub caricaParole()
-        ' This is set before setup so ComboBox1_SelectedIndexChanged skips setup while frase is
+        ' This is set before reset so ComboBox1_SelectedIndexChanged skips reset while frase is
         ' not yet loaded, as when Form1_Load sets SelectedIndex.
         sup = True
         Dim stringa As String
@@ -34,7 +34,7 @@ Public Class Form1
             cont = cont + 1
         Loop
         sr.Close()
-        setup()
+        reset()
     End Sub
 
     Private Sub setup()
@@ -155,7 +155,7 @@ Public Class Form1
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         If (sup = True) Then
-            setup()
+            reset()
         End If
     End Sub
 

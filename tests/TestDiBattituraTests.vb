@@ -103,6 +103,12 @@ Public Class TestDiBattituraTests
         Scrivi(f.RichTextBox1.Text)
         Assert.Equal("Testo inserito correttamente", f.TextBox1.Text)
         Assert.Matches("^Parole al Minuto: \d+$", f.Label2.Text)
+
+        ' Changing the language with text in the box starts the clock only at the first key.
+        f.ComboBox1.SelectedIndex = 1
+        Threading.Thread.Sleep(1000)
+        Scrivi(f.RichTextBox1.Text)
+        Assert.InRange(Val(f.Label4.Text.Substring(6)), 0, 0.99)
     End Sub
 
     <Fact>
@@ -112,10 +118,15 @@ Public Class TestDiBattituraTests
         Dim editor As Parole = Global.TestDiBattitura.My.MyProject.Forms.Parole
         Assert.Equal(File.ReadAllLines("input.txt").Skip(1), editor.TextBox1.Lines)
         editor.TextBox1.Text = "uno" + vbCrLf + vbCrLf + "due" + vbCrLf + "tre"
+        f.TextBox1.Text = "x"
         editor.Button1.PerformClick()
         Assert.Equal({"3", "uno", "due", "tre"}, File.ReadAllLines("input.txt"))
         Assert.All(Parole(), Sub(p) Assert.Contains(p, {"uno", "due", "tre"}))
         Assert.True(editor.IsDisposed)
+        ' The clock starts at the first key, not at the save that cleared the box.
+        Threading.Thread.Sleep(1000)
+        Scrivi(f.RichTextBox1.Text)
+        Assert.InRange(Val(f.Label4.Text.Substring(6)), 0, 0.99)
     End Sub
 
     <Fact>

@@ -268,7 +268,8 @@ Public Class Form1
             RichTextBox1.BackColor = Color.White
             ' Every 5 characters, spaces included, count as one word. For example, 300 characters
             ' in 60 s gives 300 / 5 / 1 = 60 WPM.
-            Dim temp As Integer = CType(lunghezzaFrase / 5 / (tempoTotale / 60), Integer)
+            ' A target entered in one change, such as a paste, can measure no time: WPM is then 0.
+            Dim temp As Integer = If(tempoTotale > 0, CType(lunghezzaFrase / 5 / (tempoTotale / 60), Integer), 0)
             Label2.Text = "WPM: " + CType(temp, String)
             Select Case ComboBox1.SelectedIndex
                 Case 0

@@ -269,13 +269,13 @@ Public Class Form1
             ' Every 5 characters, spaces included, count as one word. For example, 300 characters
             ' in 60 s gives 300 / 5 / 1 = 60 WPM.
             ' A target entered in one change, such as a paste, can measure no time: WPM is then 0.
-            Dim temp As Integer = If(tempoTotale > 0, CType(lunghezzaFrase / 5 / (tempoTotale / 60), Integer), 0)
-            Label2.Text = "WPM: " + CType(temp, String)
+            Dim paroleAlMinuto As Integer = If(tempoTotale > 0, CType(lunghezzaFrase / 5 / (tempoTotale / 60), Integer), 0)
+            Label2.Text = "WPM: " + CType(paroleAlMinuto, String)
             Select Case ComboBox1.SelectedIndex
                 Case 0
-                    Label2.Text = "Parole al Minuto: " + CType(temp, String)
+                    Label2.Text = "Parole al Minuto: " + CType(paroleAlMinuto, String)
                 Case 1
-                    Label2.Text = "WPM: " + CType(temp, String)
+                    Label2.Text = "WPM: " + CType(paroleAlMinuto, String)
             End Select
         End If
     End Sub

@@ -11,14 +11,14 @@ Public Class Form1
     Dim lunghezzaMassimaFrase As Integer = 10
     Dim caratteriScrittiCorrettamente
     Dim crono As Integer = 0
-    Dim sup As Boolean = False
+    Dim paroleCaricate As Boolean = False
     Dim impostazioni As Boolean = False
     Dim lunghezzaFrase As Integer
 
     Public Sub caricaParole()
         ' This is set before reset so ComboBox1_SelectedIndexChanged skips reset while frase is
         ' not yet loaded, as when Form1_Load sets SelectedIndex.
-        sup = True
+        paroleCaricate = True
         Dim stringa As String
         Dim cont As Integer = 1
         Dim sr As StreamReader = New _
@@ -154,7 +154,7 @@ Public Class Form1
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
-        If (sup = True) Then
+        If (paroleCaricate = True) Then
             reset()
         End If
     End Sub

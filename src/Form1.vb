@@ -211,7 +211,7 @@ Public Class Form1
         ' This only updates on a correct prefix, so while there is an error the bar and green span
         ' stay at the last correct length.
         If Not commessoErrore Then 'imposta percentuale di scrittura
-            percentualeScrittura = CType(Len(TextBox1.Text), Double) / CType(Len(RichTextBox1.Text), Double)
+            percentualeScrittura = Len(TextBox1.Text) / Len(RichTextBox1.Text)
             caratteriScrittiCorrettamente = Len(TextBox1.Text)
         End If
         Dim valoreProgressBar As Integer = CType(ProgressBar1.Maximum * percentualeScrittura, Integer)
